@@ -98,7 +98,6 @@ Public Module VZipHelper
             Case 2
                 Dim fz As New FastZip()
                 If password <> "" Then fz.Password = password
-                Directory.CreateDirectory(outputFolder)
                 fz.ExtractZip(filePath, outputFolder, Nothing)
             Case Else
                 Throw New InvalidDataException("Unsupported file format — only .vzip and .zip files can be extracted.")
