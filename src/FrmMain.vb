@@ -54,7 +54,10 @@ Public Class FrmMain
         Dim cleanName As String = If(Directory.Exists(sourcePath),
             Path.GetFileName(trimmed),
             Path.GetFileNameWithoutExtension(trimmed))
-        txtZipOutput.Text = Path.Combine(Path.GetDirectoryName(trimmed), cleanName & ".vzip")
+        ' A drive root such as "C:\" has no parent folder and no name, so its output is left for
+        ' the user to pick with Browse.
+        txtZipOutput.Text = If(Path.GetDirectoryName(sourcePath) Is Nothing, "",
+            Path.Combine(Path.GetDirectoryName(trimmed), cleanName & ".vzip"))
     End Sub
 
     ' Updates the "Set as Default App" status label below the tabs
