@@ -75,7 +75,7 @@ Public Module VZipHelper
             Using fs As FileStream = File.OpenRead(filePath)
                 count = fs.Read(head, 0, head.Length)
             End Using
-            If count = 6 AndAlso head.Take(4).SequenceEqual(Signature) AndAlso
+            If count = head.Length AndAlso head.Take(Signature.Length).SequenceEqual(Signature) AndAlso
                head(4) = FormatVersion AndAlso head(5) <= 1 Then
                 Return head(5)
             End If
@@ -84,7 +84,7 @@ Public Module VZipHelper
                ((head(2) = 3 AndAlso head(3) = 4) OrElse (head(2) = 5 AndAlso head(3) = 6)) Then
                 Return 2
             End If
-        Catch ex As Exception
+        Catch
             ' A missing or unreadable file is simply not a supported archive.
         End Try
         Return -1
